@@ -191,8 +191,10 @@ Partial Public Class frmMain
             menuRandom.Enabled = True
             menuHuman.Enabled = True
             menuComputer.Enabled = True
-            menuLebel1.Enabled = True
-            menuLebel2.Enabled = True
+            If FightStyle = 2 Then
+                menuLebel1.Enabled = True
+                menuLebel2.Enabled = True
+            End If
         End If
         Game_History_Clear()
     End Sub
