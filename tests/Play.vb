@@ -83,14 +83,14 @@ Friend Module Play
         Return Messages(Sub() item.PerformClick(), answer)
     End Function
 
-    ' 盤面を画面の絵から読む。行ごとに A～H、x は黒、o は白、- は空き。
+    ' 盤面を画面の絵から読む。行ごとに A～H、x は黒（真っ黒）、o は白（灰色）、- は空き（緑）。
     Function Board(ByVal f As osero.frmMain) As String
         Dim rows As New List(Of String)
         For r As Integer = 1 To 8
             Dim line As String = ""
             For c As Integer = 1 To 8
                 Dim p As Color = CType(Square(f, Chr(64 + c) & r).Image, Bitmap).GetPixel(14, 14)
-                line &= If(p.R = 0 AndAlso p.G = 0 AndAlso p.B = 0, "x", If(p.R = 255 AndAlso p.G = 255 AndAlso p.B = 255, "o", "-"))
+                line &= If(p.R = 0 AndAlso p.G = 0 AndAlso p.B = 0, "x", If(p.R = p.G AndAlso p.G = p.B, "o", "-"))
             Next
             rows.Add(line)
         Next
