@@ -12,8 +12,7 @@ Public Class ComputerTests
 
     <Fact>
     Public Sub LevelOneAnswersOnTimer1WithTheMostFlips()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.False(f.menuLebel1.Enabled)
             Assert.Empty(Menu(f.menuComputer))
             Assert.Equal("コンピュータと対戦１", f.FightName.Text)
@@ -31,20 +30,15 @@ Public Class ComputerTests
             PlayAgainstComputer(f, "C2 A2")
             Assert.Equal("--------/xxx-----/--o-----/--oox---/--ooo---/--------/--------/--------", Board(f))
 
-            Assert.Empty(Menu(f.menuData))
-            Dim hist As osero.DialogHist = osero.My.MyProject.Forms.DialogHist
-            Assert.Equal(6, hist.txtHist.Lines.Count(Function(l) l <> ""))
-            Assert.EndsWith("○（C, 5）" & Environment.NewLine, hist.txtHist.Text)
-            hist.Close()
-        Finally
-            f.Close()
-        End Try
+            Dim moves As String = DataList(f)
+            Assert.Equal(6, moves.Split({Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries).Length)
+            Assert.EndsWith("○（C, 5）" & Environment.NewLine, moves)
+        End Using
     End Sub
 
     <Fact>
     Public Sub LevelTwoTakesAnEdgeSquareFirst()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Empty(Menu(f.menuComputer))
             PlayAgainstComputer(f, "C4")
             ' レベルを変えると画面はクリアされる
@@ -59,9 +53,7 @@ Public Class ComputerTests
             Assert.Empty(Menu(f.menuRandom))
             Assert.False(f.menuLebel1.Enabled)
             Assert.False(f.menuLebel2.Enabled)
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
 End Class

@@ -2,8 +2,7 @@ Public Class DialogTests
 
     <Fact>
     Public Sub HelpShowsItsTextAndOkClosesIt()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             For Each time As Integer In {1, 2}
                 Assert.Empty(Menu(f.menuSetumei))
                 Dim help As osero.DialogSetu = osero.My.MyProject.Forms.DialogSetu
@@ -13,15 +12,12 @@ Public Class DialogTests
                 help.SetuOK.PerformClick()
                 Assert.True(help.IsDisposed)
             Next
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub VersionShowsTheVersionAndOkClosesIt()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             For Each time As Integer In {1, 2}
                 Assert.Empty(Menu(f.menuVersion))
                 Dim ver As osero.DialogVer = osero.My.MyProject.Forms.DialogVer
@@ -30,15 +26,12 @@ Public Class DialogTests
                 ver.VerOK.PerformClick()
                 Assert.True(ver.IsDisposed)
             Next
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub DataListsTheRecordedMovesInOrder()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Empty(Menu(f.menuHuman))
             Assert.False(f.menuData.Enabled)
             PlayMoves(f, "D3 C3")
@@ -49,9 +42,7 @@ Public Class DialogTests
             Assert.True(hist.Right <= f.Left + 8)
             Assert.Equal("●（D, 3）" & Environment.NewLine & "○（C, 3）" & Environment.NewLine, hist.txtHist.Text)
             hist.Close()
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
 End Class

@@ -12,8 +12,7 @@ Public Class GameEndTests
 
     <Fact>
     Public Sub AFullBoardEndsTheGameOnceWithTheWinner()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Empty(Menu(f.menuHuman))
             PlayMoves(f, FULL_GAME)
             Assert.Equal({"黒の勝ち！"}, Place(f, "H2"))
@@ -23,30 +22,24 @@ Public Class GameEndTests
             Assert.True(f.menuReplay.Enabled)
             Assert.False(f.menuGameOver.Enabled)
             Assert.Equal({ENDED_MSG}, Place(f, "A1"))
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub ASideWithNoStonesLosesBeforeTheBoardIsFull()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Empty(Menu(f.menuHuman))
             PlayMoves(f, WIPE_GAME)
             Assert.Equal({"黒の勝ち！"}, Place(f, "F7"))
             Assert.Equal(WIPE_BOARD, Board(f))
             Assert.Equal("0 15 49", Counts(f))
             Assert.Equal({ENDED_MSG}, Place(f, "H8"))
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub AComputerWithNoMoveLoses()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Empty(Menu(f.menuComputer))
             For Each cell As String In "C4 C2 D3 A1 B1".Split(" "c)
                 Assert.Empty(Place(f, cell))
@@ -58,15 +51,12 @@ Public Class GameEndTests
             Assert.Empty(Tick(f.Timer1))
             Assert.Equal({"ゲームは終了しています。ゲームを再開するには" & vbCrLf & "「画面のクリア」ボタンをクリックするか、" & vbCrLf &
                           "「対戦の種類」または「レベル」を変更してください。"}, Place(f, "H8"))
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub ResigningAsksAndKeepsTheHistory()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Empty(Menu(f.menuHuman))
             PlayMoves(f, "D3 C3")
             Dim question As List(Of String) = Menu(f.menuGameOver, DialogResult.Cancel)
@@ -80,13 +70,8 @@ Public Class GameEndTests
             Assert.True(f.menuReplay.Enabled)
             Assert.False(f.menuGameOver.Enabled)
             Assert.Equal({ENDED_MSG}, Place(f, "E6"))
-            Assert.Empty(Menu(f.menuData))
-            Dim hist As osero.DialogHist = osero.My.MyProject.Forms.DialogHist
-            Assert.Equal("●（D, 3）" & Environment.NewLine & "○（C, 3）" & Environment.NewLine, hist.txtHist.Text)
-            hist.Close()
-        Finally
-            f.Close()
-        End Try
+            Assert.Equal("●（D, 3）" & Environment.NewLine & "○（C, 3）" & Environment.NewLine, DataList(f))
+        End Using
     End Sub
 
 End Class

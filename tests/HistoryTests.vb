@@ -1,7 +1,5 @@
 Public Class HistoryTests
 
-    Const START As String = "--------/--------/--------/---ox---/---xo---/--------/--------/--------"
-
     ' 人間同士の対局を終わらせて、再現を始める。
     Function StartReplay(ByVal f As osero.frmMain) As List(Of String)
         Assert.Empty(Menu(f.menuHuman))
@@ -12,8 +10,7 @@ Public Class HistoryTests
 
     <Fact>
     Public Sub ReplayPlaysTheRecordedGameMoveByMove()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Empty(StartReplay(f))
             Assert.Equal("*** 対戦の再現中 ***", f.JunMsg.Text)
             Assert.Equal(START, Board(f))
@@ -37,15 +34,12 @@ Public Class HistoryTests
                 Assert.True(item.Enabled)
             Next
             Assert.False(f.menuLebel1.Enabled)
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub ClearStartsANewGameAndCancelsAReplay()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Empty(StartReplay(f))
             Assert.Empty(Tick(f.Timer2))
             f.buttonGamenClear.PerformClick()
@@ -61,9 +55,7 @@ Public Class HistoryTests
             Assert.Equal(START, Board(f))
             Assert.Empty(Place(f, "D3"))
             Assert.Equal("○   次は白の番よ", f.JunMsg.Text)
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
 End Class

@@ -7,6 +7,9 @@ Imports System.Reflection
 ''' </summary>
 Friend Module Play
 
+    ' 始めの盤面（Board の形）
+    Friend Const START As String = "--------/--------/--------/---ox---/---xo---/--------/--------/--------"
+
     ' プログラムの起動（My.Application の OnCreateMainForm）と同じ既定インスタンスを開く。
     ' タイマーは止めておき、Tick はテストが自分で送る。
     Function OpenMain() As osero.frmMain
@@ -81,6 +84,15 @@ Friend Module Play
 
     Function Menu(ByVal item As ToolStripMenuItem, Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of String)
         Return Messages(Sub() item.PerformClick(), answer)
+    End Function
+
+    ' データ を開いて手の一覧を読み、閉じる。
+    Function DataList(ByVal f As osero.frmMain) As String
+        Assert.Empty(Menu(f.menuData))
+        Dim hist As osero.DialogHist = osero.My.MyProject.Forms.DialogHist
+        Dim text As String = hist.txtHist.Text
+        hist.Close()
+        Return text
     End Function
 
     ' 盤面を画面の絵から読む。行ごとに A～H、x は黒（真っ黒）、o は白（灰色）、- は空き（緑）。

@@ -1,13 +1,11 @@
 Public Class PlayTests
 
-    Const START As String = "--------/--------/--------/---ox---/---xo---/--------/--------/--------"
     Const AFTER_D3 As String = "--------/--------/---x----/---xx---/---xo---/--------/--------/--------"
     Const AFTER_D3_C3 As String = "--------/--------/--ox----/---ox---/---xo---/--------/--------/--------"
 
     <Fact>
     Public Sub MouseClickMovesTheCursorAndDoubleClickPlacesAndFlips()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Empty(Messages(Sub() Raise(f.Koma43, "OnClick", EventArgs.Empty)))
             Assert.Equal("カーソル（D, 3）", f.CursorLoc.Text)
             Assert.Equal(Color.FromArgb(255, 255, 128), f.Koma43.BackColor)
@@ -16,28 +14,22 @@ Public Class PlayTests
             Assert.Empty(Place(f, "D3"))
             Assert.Equal(AFTER_D3, Board(f))
             Assert.Equal("1 4 59", Counts(f))
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub SquaresThatFlipNothingOrAreTakenAreRefused()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Equal({"リバースできません"}, Place(f, "A1"))
             Assert.Equal({"すでにコマが置かれています"}, Place(f, "D4"))
             Assert.Equal(START, Board(f))
             Assert.Equal("2 2 60", Counts(f))
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub KeysMoveTheCursorAndShiftPlaces()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Empty(Menu(f.menuHuman))
             Assert.Empty(Key(f, Keys.D3))
             Assert.Equal("カーソル（A, 3）", f.CursorLoc.Text)
@@ -51,15 +43,12 @@ Public Class PlayTests
             Assert.Empty(Key(f, Keys.ShiftKey Or Keys.Shift))
             Assert.Equal(AFTER_D3_C3, Board(f))
             Assert.Equal({"すでにコマが置かれています"}, Key(f, Keys.ShiftKey Or Keys.Shift))
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub RandomTrialKeepsTheTurnUntilTheButtonPassesIt()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Empty(Place(f, "D3"))
             Assert.Equal("●   次は黒の番よ", f.JunMsg.Text)
             Assert.False(f.menuData.Enabled)
@@ -73,15 +62,12 @@ Public Class PlayTests
             Assert.Empty(Menu(f.menuHuman))
             Assert.Equal(START, Board(f))
             Assert.Equal("2 2 60", Counts(f))
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub HumanPlayPassesTheTurnAfterEachLegalMove()
-        Dim f As osero.frmMain = OpenMain()
-        Try
+        Using f As osero.frmMain = OpenMain()
             Assert.Empty(Menu(f.menuHuman))
             Assert.Equal("人間同士の対戦", f.FightName.Text)
             Assert.False(f.buttonJunChange.Enabled)
@@ -94,9 +80,7 @@ Public Class PlayTests
             Assert.Empty(Place(f, "C3"))
             Assert.Equal("●   次は黒の番よ", f.JunMsg.Text)
             Assert.Equal(AFTER_D3_C3, Board(f))
-        Finally
-            f.Close()
-        End Try
+        End Using
     End Sub
 
 End Class
