@@ -12,4 +12,12 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EndClosesTheMainWindow()
+        Using f As osero.frmMain = OpenMain()
+            Assert.Empty(Menu(f.menuEnd))
+            Assert.True(f.IsDisposed)
+        End Using
+    End Sub
+
 End Class
