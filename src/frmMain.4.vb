@@ -270,10 +270,10 @@ Partial Public Class frmMain
             ' white 1), so the history must hold the moves in alternating order.
             If AgainCount Mod 2 = 0 Then
                 SelfSide = 1
-                Me.KomaObj(i, j).image = Image.FromFile(siroPath)
+                Me.KomaObj(i, j).image = siroImage
             Else
                 SelfSide = 2
-                Me.KomaObj(i, j).image = Image.FromFile(kuroPath)
+                Me.KomaObj(i, j).image = kuroImage
             End If
 
             'IがLongに移行したため、ニューメリックにせざるを得なくなった。結果としてchr(Asc())がエラーとなるための処置
@@ -313,6 +313,10 @@ Partial Public Class frmMain
         kuroPath = GamePath & "kuro.gif"
         siroPath = GamePath & "siro.gif"
         nasiPath = GamePath & "nasi.gif"
+        '画像は一度だけ読み込み、全てのコマで使い回す
+        kuroImage = Image.FromFile(kuroPath)
+        siroImage = Image.FromFile(siroPath)
+        nasiImage = Image.FromFile(nasiPath)
 
         'ゲームボードタイトル「A-H」の設定
         Dim MidasiH As Label
@@ -373,17 +377,17 @@ Partial Public Class frmMain
 
         For i = 1 To 8
             For j = 1 To 8
-                Me.KomaObj(i, j).image = Image.FromFile(nasiPath)
+                Me.KomaObj(i, j).image = nasiImage
                 Me.KomaObj(i, j).BackColor = Color.White
                 GameData(i, j) = 0
             Next j
         Next i
 
         '初期装着処理
-        Me.KomaObj(4, 4).image = Image.FromFile(siroPath)
-        Me.KomaObj(5, 4).image = Image.FromFile(kuroPath)
-        Me.KomaObj(4, 5).image = Image.FromFile(kuroPath)
-        Me.KomaObj(5, 5).image = Image.FromFile(siroPath)
+        Me.KomaObj(4, 4).image = siroImage
+        Me.KomaObj(5, 4).image = kuroImage
+        Me.KomaObj(4, 5).image = kuroImage
+        Me.KomaObj(5, 5).image = siroImage
         ' 1 is the white (siro) stone and 2 is the black (kuro) stone. The four centre squares
         ' start in the standard diagonal pattern.
         GameData(4, 4) = 1 : GameData(5, 4) = 2 : GameData(4, 5) = 2 : GameData(5, 5) = 1

@@ -82,9 +82,9 @@ Partial Public Class frmMain
         If GameData(CInt(A), CInt(B)) = 0 Then
 
             If SelfSide = 2 Then
-                sender.image = Image.FromFile(kuroPath)
+                sender.image = kuroImage
             ElseIf SelfSide = 1 Then
-                sender.image = Image.FromFile(siroPath)
+                sender.image = siroImage
             End If
 
             ' The square is marked before Check_and_Reverse is called.
@@ -204,9 +204,9 @@ Partial Public Class frmMain
 
             If GameData(CInt(X), CInt(Y)) = 0 Then
                 If SelfSide = 2 Then
-                    CursorObj.image = Image.FromFile(kuroPath)
+                    CursorObj.image = kuroImage
                 ElseIf SelfSide = 1 Then
-                    CursorObj.image = Image.FromFile(siroPath)
+                    CursorObj.image = siroImage
                 End If
 
                 GameData(CInt(X), CInt(Y)) = SelfSide

@@ -49,7 +49,7 @@ Partial Public Class frmMain
         Dim CheckSide As Integer
 
         ' CheckSide is the colour that can be captured. Any MySide other than 1 is treated as side
-        ' 2, with flips drawn using kuroPath.
+        ' 2, with flips drawn using kuroImage.
         If MySide = 1 Then
             CheckSide = 2
         Else
@@ -99,9 +99,9 @@ Partial Public Class frmMain
                         checkLocX = checkLocX - 1
 
                         If MySide = 1 Then
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(siroPath)
+                            KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(kuroPath)
+                            KomaObj(checkLocX, checkLocY).image = kuroImage
                         End If
 
                         GameData(checkLocX, checkLocY) = MySide
@@ -147,9 +147,9 @@ Partial Public Class frmMain
                         checkLocY = checkLocY - CInt(1)
 
                         If MySide = 1 Then
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(siroPath)
+                            KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(kuroPath)
+                            KomaObj(checkLocX, checkLocY).image = kuroImage
                         End If
 
                         GameData(checkLocX, checkLocY) = MySide
@@ -184,9 +184,9 @@ Partial Public Class frmMain
                         checkLocY = checkLocY - CInt(1)
 
                         If MySide = 1 Then
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(siroPath)
+                            KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(kuroPath)
+                            KomaObj(checkLocX, checkLocY).image = kuroImage
                         End If
 
                         GameData(checkLocX, checkLocY) = MySide
@@ -228,9 +228,9 @@ Partial Public Class frmMain
                         checkLocY = checkLocY - CInt(1)
 
                         If MySide = 1 Then
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(siroPath)
+                            KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(kuroPath)
+                            KomaObj(checkLocX, checkLocY).image = kuroImage
                         End If
 
                         GameData(checkLocX, checkLocY) = MySide
@@ -267,9 +267,9 @@ Partial Public Class frmMain
                         checkLocX = checkLocX + CInt(1)
 
                         If MySide = 1 Then
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(siroPath)
+                            KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(kuroPath)
+                            KomaObj(checkLocX, checkLocY).image = kuroImage
                         End If
 
                         GameData(checkLocX, checkLocY) = MySide
@@ -310,9 +310,9 @@ Partial Public Class frmMain
                         checkLocY = checkLocY + CInt(1)
 
                         If MySide = 1 Then
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(siroPath)
+                            KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(kuroPath)
+                            KomaObj(checkLocX, checkLocY).image = kuroImage
                         End If
 
                         GameData(checkLocX, checkLocY) = MySide
@@ -347,9 +347,9 @@ Partial Public Class frmMain
                         checkLocY = checkLocY + CInt(1)
 
                         If MySide = 1 Then
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(siroPath)
+                            KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(kuroPath)
+                            KomaObj(checkLocX, checkLocY).image = kuroImage
                         End If
 
                         GameData(checkLocX, checkLocY) = MySide
@@ -389,9 +389,9 @@ Partial Public Class frmMain
                         checkLocY = checkLocY + CInt(1)
 
                         If MySide = 1 Then
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(siroPath)
+                            KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
-                            KomaObj(checkLocX, checkLocY).image = System.Drawing.Image.FromFile(kuroPath)
+                            KomaObj(checkLocX, checkLocY).image = kuroImage
                         End If
 
                         GameData(checkLocX, checkLocY) = MySide
@@ -414,7 +414,7 @@ Partial Public Class frmMain
         If kuroFlag = False Then
             If GameEndFlag = False Then
                 MsgBox("リバースできません", MsgBoxStyle.Exclamation, MsgBoxTitle)
-                KomaObj(TempX, TempY).image = System.Drawing.Image.FromFile(nasiPath)
+                KomaObj(TempX, TempY).image = nasiImage
                 GameData(TempX, TempY) = 0
             End If
             Return False
@@ -738,7 +738,7 @@ Partial Public Class frmMain
         End If
 
         ' Only the placed square is set here. The captured pieces stay unflipped in this routine.
-        KomaObj(KomaX, KomaY).image = System.Drawing.Image.FromFile(siroPath)
+        KomaObj(KomaX, KomaY).image = siroImage
         ' Check_and_Reverse takes its square from CursorObj's name, so the cursor is moved onto
         ' the new piece before any flipping is done for it.
         GameData(KomaX, KomaY) = 1

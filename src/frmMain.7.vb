@@ -307,7 +307,7 @@ Partial Public Class frmMain
                 If KomaObj(NextX, NextY).Name <> CursorObj.Name Then
                     CursorObj.BackColor = Color.White
                 End If
-                KomaObj(NextX, NextY).image = Image.FromFile(siroPath)
+                KomaObj(NextX, NextY).image = siroImage
                 ' Value 1 is white, so the computer always plays white.
                 GameData(NextX, NextY) = 1
                 ' CursorObj must point at the placed cell afterwards, because the next move
@@ -321,7 +321,7 @@ Partial Public Class frmMain
                 If KomaObj(MinBottomBottomX, MinBottomBottomY).Name <> CursorObj.Name Then
                     CursorObj.BackColor = Color.White
                 End If
-                KomaObj(MinBottomBottomX, MinBottomBottomY).image = Image.FromFile(siroPath)
+                KomaObj(MinBottomBottomX, MinBottomBottomY).image = siroImage
                 GameData(MinBottomBottomX, MinBottomBottomY) = 1
                 CursorObj = KomaObj(MinBottomBottomX, MinBottomBottomY)
             End If

@@ -94,6 +94,9 @@ Partial Public Class frmMain
 	Private kuroPath As String  'くろ画像パス
 	Private siroPath As String  'しろ画像パス
 	Private nasiPath As String  'なし画像パス
+	Private kuroImage As Image  'くろ画像
+	Private siroImage As Image  'しろ画像
+	Private nasiImage As Image  'なし画像
 
 	Private CursorObj As Object
 	''' <summary>
