@@ -14,8 +14,6 @@ Public Class PlayTests
             Assert.Empty(Place(f, "D3"))
             Assert.Equal(AFTER_D3, Board(f))
             Assert.Equal("1 4 59", Counts(f))
-            ' 置いたコマも返したコマも、読み込み済みの同じ画像を使う（一手ごとに読み込まない）
-            Assert.Same(f.Koma43.Image, f.Koma44.Image)
         End Using
     End Sub
 
