@@ -58,7 +58,7 @@ Partial Public Class frmMain
             If AgainFlag = -1 Then
                 MsgBox("ゲームは終了しています。ゲームを再開するには" + vbCrLf + _
                 "「画面のクリア」ボタンをクリックしてください。", MsgBoxStyle.Exclamation, MsgBoxTitle)
-            ElseIf FightStyle = 2 Then
+            ElseIf FightStyle = FS_COMPUTER Then
                 MsgBox("ゲームは終了しています。ゲームを再開するには" + vbCrLf + "「画面のクリア」ボタンをクリックするか、" + vbCrLf + _
                 "「対戦の種類」または「レベル」を変更してください。", MsgBoxStyle.Exclamation, MsgBoxTitle)
             Else
@@ -69,7 +69,7 @@ Partial Public Class frmMain
         End If
         ' In FightStyle 2, a -1 left from the player's own last move blocks another placement
         ' until that flag is changed again.
-        If FightStyle = 2 And MyReverseFinishedFlag = -1 Then
+        If FightStyle = FS_COMPUTER And MyReverseFinishedFlag = -1 Then
             MsgBox("やだ、待ってよー。あたし、まだいってない！" + vbCrLf + "せっかちなんだから、もー。ぷんぷん！！", MsgBoxStyle.Exclamation, MsgBoxTitle)
             Exit Sub
         End If
@@ -79,11 +79,11 @@ Partial Public Class frmMain
         B = Mid(sender.name, 6, 1)
 
         ' Only empty squares (0) can take a piece.
-        If GameData(CInt(A), CInt(B)) = 0 Then
+        If GameData(CInt(A), CInt(B)) = NASI Then
 
-            If SelfSide = 2 Then
+            If SelfSide = KURO Then
                 sender.image = kuroImage
-            ElseIf SelfSide = 1 Then
+            ElseIf SelfSide = SIRO Then
                 sender.image = siroImage
             End If
 
@@ -97,8 +97,8 @@ Partial Public Class frmMain
             MyReverseFinishedFlag = Check_and_Reverse(SelfSide)
 
             ' Moves are recorded only when Check_and_Reverse returns -1, and never in the
-            ' two-player style. Te is incremented first, so HistoryData(0) is never written.
-            If MyReverseFinishedFlag = -1 And Not FightStyle = 1 Then
+            ' random trial. Te is incremented first, so HistoryData(0) is never written.
+            If MyReverseFinishedFlag = -1 And Not FightStyle = FS_RANDOM Then
                 Te = Te + 1
                 HistoryData(Te).Col = CInt(A)
                 HistoryData(Te).Row = CInt(B)
@@ -113,7 +113,7 @@ Partial Public Class frmMain
             Siro_Kuro_Count()
             ' The turn passes to the computer only after a move that returned -1, and only while
             ' the game has not ended.
-            If (FightStyle = 3 Or FightStyle = 2) Then
+            If (FightStyle = FS_HUMAN Or FightStyle = FS_COMPUTER) Then
                 If MyReverseFinishedFlag = -1 And GameEndFlag = 0 Then
                     Jun_Change()
                 End If
@@ -185,7 +185,7 @@ Partial Public Class frmMain
                 If AgainFlag = -1 Then
                     MsgBox("ゲームは終了しています。ゲームを再開するには" + vbCrLf + _
                     "「画面のクリア」ボタンをクリックしてください。", MsgBoxStyle.Exclamation, MsgBoxTitle)
-                ElseIf FightStyle = 2 Then
+                ElseIf FightStyle = FS_COMPUTER Then
                     MsgBox("ゲームは終了しています。ゲームを再開するには" + vbCrLf + "「画面のクリア」ボタンをクリックするか、" + vbCrLf + _
                     "「対戦の種類」または「レベル」を変更してください。", MsgBoxStyle.Exclamation, MsgBoxTitle)
                 Else
@@ -194,7 +194,7 @@ Partial Public Class frmMain
                 End If
                 Exit Sub
             End If
-            If FightStyle = 2 And MyReverseFinishedFlag = -1 Then
+            If FightStyle = FS_COMPUTER And MyReverseFinishedFlag = -1 Then
                 MsgBox("やだ、待ってよー。あたし、まだいってない！" + vbCrLf + "せっかちなんだから、もー。ぷんぷん！！", MsgBoxStyle.Exclamation, MsgBoxTitle)
                 Exit Sub
             End If
@@ -202,10 +202,10 @@ Partial Public Class frmMain
             Dim X As Object = Mid(CursorObj.name, 5, 1)
             Dim Y As Object = Mid(CursorObj.name, 6, 1)
 
-            If GameData(CInt(X), CInt(Y)) = 0 Then
-                If SelfSide = 2 Then
+            If GameData(CInt(X), CInt(Y)) = NASI Then
+                If SelfSide = KURO Then
                     CursorObj.image = kuroImage
-                ElseIf SelfSide = 1 Then
+                ElseIf SelfSide = SIRO Then
                     CursorObj.image = siroImage
                 End If
 
@@ -215,7 +215,7 @@ Partial Public Class frmMain
 
                 MyReverseFinishedFlag = Check_and_Reverse(SelfSide)
 
-                If MyReverseFinishedFlag = -1 And Not FightStyle = 1 Then
+                If MyReverseFinishedFlag = -1 And Not FightStyle = FS_RANDOM Then
                     Te = Te + 1
                     HistoryData(Te).Col = CInt(X)
                     HistoryData(Te).Row = CInt(Y)
@@ -226,7 +226,7 @@ Partial Public Class frmMain
                 End If
 
                 Siro_Kuro_Count()
-                If (FightStyle = 3 Or FightStyle = 2) Then
+                If (FightStyle = FS_HUMAN Or FightStyle = FS_COMPUTER) Then
                     If MyReverseFinishedFlag = -1 And GameEndFlag = 0 Then
                         Jun_Change()
                     End If

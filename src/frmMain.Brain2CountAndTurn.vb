@@ -56,7 +56,7 @@ Partial Public Class frmMain
 
         For BaseX = 1 To 8
             For BaseY = 1 To 8
-                If GameData(BaseX, BaseY) = 0 Then
+                If GameData(BaseX, BaseY) = NASI Then
                     '白コマ検索開始
                     Cnt = 0
                     ' Cnt totals the flips over all eight directions for this cell, while SaveCnt
@@ -72,7 +72,7 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(Cur, BaseY) = 1 Then
+                        If GameData(Cur, BaseY) = SIRO Then
                             ' Black pieces count only when a white piece closes the run. A run
                             ' that ends on an empty cell or at the border is dropped.
                             If SaveCnt <> 0 Then
@@ -80,7 +80,7 @@ Partial Public Class frmMain
                             End If
                             Exit For
                         Else
-                            If GameData(Cur, BaseY) = 2 Then
+                            If GameData(Cur, BaseY) = KURO Then
                                 SaveCnt = SaveCnt + 1
                             Else
                                 Exit For
@@ -102,13 +102,13 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(BaseX - SeekX, BaseY - SeekX) = 1 Then
+                        If GameData(BaseX - SeekX, BaseY - SeekX) = SIRO Then
                             If SaveCnt <> 0 Then
                                 Cnt = Cnt + SaveCnt
                             End If
                             Exit For
                         Else
-                            If GameData(BaseX - SeekX, BaseY - SeekX) = 2 Then
+                            If GameData(BaseX - SeekX, BaseY - SeekX) = KURO Then
                                 SaveCnt = SaveCnt + 1
                             Else
                                 Exit For
@@ -124,13 +124,13 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(BaseX, BaseY - SeekY) = 1 Then
+                        If GameData(BaseX, BaseY - SeekY) = SIRO Then
                             If SaveCnt <> 0 Then
                                 Cnt = Cnt + SaveCnt
                             End If
                             Exit For
                         Else
-                            If GameData(BaseX, BaseY - SeekY) = 2 Then
+                            If GameData(BaseX, BaseY - SeekY) = KURO Then
                                 SaveCnt = SaveCnt + 1
                             Else
                                 Exit For
@@ -150,13 +150,13 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(BaseX + SeekX, BaseY - SeekX) = 1 Then
+                        If GameData(BaseX + SeekX, BaseY - SeekX) = SIRO Then
                             If SaveCnt <> 0 Then
                                 Cnt = Cnt + SaveCnt
                             End If
                             Exit For
                         Else
-                            If GameData(BaseX + SeekX, BaseY - SeekX) = 2 Then
+                            If GameData(BaseX + SeekX, BaseY - SeekX) = KURO Then
                                 SaveCnt = SaveCnt + 1
                             Else
                                 Exit For
@@ -172,13 +172,13 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(BaseX + SeekX, BaseY) = 1 Then
+                        If GameData(BaseX + SeekX, BaseY) = SIRO Then
                             If SaveCnt <> 0 Then
                                 Cnt = Cnt + SaveCnt
                             End If
                             Exit For
                         Else
-                            If GameData(BaseX + SeekX, BaseY) = 2 Then
+                            If GameData(BaseX + SeekX, BaseY) = KURO Then
                                 SaveCnt = SaveCnt + 1
                             Else
                                 Exit For
@@ -198,13 +198,13 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(BaseX + SeekX, BaseY + SeekX) = 1 Then
+                        If GameData(BaseX + SeekX, BaseY + SeekX) = SIRO Then
                             If SaveCnt <> 0 Then
                                 Cnt = Cnt + SaveCnt
                             End If
                             Exit For
                         Else
-                            If GameData(BaseX + SeekX, BaseY + SeekX) = 2 Then
+                            If GameData(BaseX + SeekX, BaseY + SeekX) = KURO Then
                                 SaveCnt = SaveCnt + 1
                             Else
                                 Exit For
@@ -220,13 +220,13 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(BaseX, BaseY + SeekY) = 1 Then
+                        If GameData(BaseX, BaseY + SeekY) = SIRO Then
                             If SaveCnt <> 0 Then
                                 Cnt = Cnt + SaveCnt
                             End If
                             Exit For
                         Else
-                            If GameData(BaseX, BaseY + SeekY) = 2 Then
+                            If GameData(BaseX, BaseY + SeekY) = KURO Then
                                 SaveCnt = SaveCnt + 1
                             Else
                                 Exit For
@@ -246,13 +246,13 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(BaseX - SeekX, BaseY + SeekX) = 1 Then
+                        If GameData(BaseX - SeekX, BaseY + SeekX) = SIRO Then
                             If SaveCnt <> 0 Then
                                 Cnt = Cnt + SaveCnt
                             End If
                             Exit For
                         Else
-                            If GameData(BaseX - SeekX, BaseY + SeekX) = 2 Then
+                            If GameData(BaseX - SeekX, BaseY + SeekX) = KURO Then
                                 SaveCnt = SaveCnt + 1
                             Else
                                 Exit For
@@ -309,7 +309,7 @@ Partial Public Class frmMain
                 End If
                 KomaObj(NextX, NextY).image = siroImage
                 ' Value 1 is white, so the computer always plays white.
-                GameData(NextX, NextY) = 1
+                GameData(NextX, NextY) = SIRO
                 ' CursorObj must point at the placed cell afterwards, because the next move
                 ' compares its Name against this one.
                 CursorObj = KomaObj(NextX, NextY)
@@ -322,7 +322,7 @@ Partial Public Class frmMain
                     CursorObj.BackColor = Color.White
                 End If
                 KomaObj(MinBottomBottomX, MinBottomBottomY).image = siroImage
-                GameData(MinBottomBottomX, MinBottomBottomY) = 1
+                GameData(MinBottomBottomX, MinBottomBottomY) = SIRO
                 CursorObj = KomaObj(MinBottomBottomX, MinBottomBottomY)
             End If
         End If
@@ -338,10 +338,10 @@ Partial Public Class frmMain
             '横行
             For y = 1 To 8
                 ' Any value other than 1 or 2 is counted as empty, so n + m + i is always 64.
-                If GameData(x, y) = 1 Then
+                If GameData(x, y) = SIRO Then
                     n = n + 1
                 Else
-                    If GameData(x, y) = 2 Then
+                    If GameData(x, y) = KURO Then
                         m = m + 1
                     Else
                         i = i + 1
@@ -370,14 +370,14 @@ Partial Public Class frmMain
 
             ' In computer play the computer is white, so fewer white pieces means the player won.
             If n < m Then
-                If FightStyle = 2 Then
+                If FightStyle = FS_COMPUTER Then
                     MsgBox("やだー、負けちゃったぁ。" & vbCrLf & _
                     "あなたの勝ち！", MsgBoxStyle.Information, MsgBoxTitle)
                 Else
                     MsgBox("黒の勝ち！", MsgBoxStyle.Information, MsgBoxTitle)
                 End If
             ElseIf n > m Then
-                If FightStyle = 2 Then
+                If FightStyle = FS_COMPUTER Then
                     MsgBox("きゃーきゃーきゃー！" & vbCrLf & _
                     "あたし、勝っちゃった！" & vbCrLf & _
                     "勝たせてくれてありがとう。", MsgBoxStyle.Information, MsgBoxTitle)
@@ -385,7 +385,7 @@ Partial Public Class frmMain
                     MsgBox("白の勝ち！", MsgBoxStyle.Information, MsgBoxTitle)
                 End If
             Else
-                If FightStyle = 2 Then
+                If FightStyle = FS_COMPUTER Then
                     MsgBox("あー・・引き分けだね。" & vbCrLf & _
                     "また、やろうね。", MsgBoxStyle.Information, MsgBoxTitle)
                 Else
@@ -395,7 +395,7 @@ Partial Public Class frmMain
             End If
 
             '練習モードの場合祝杯はしない
-            If FightStyle <> 1 Then
+            If FightStyle <> FS_RANDOM Then
                 ' FightStyle 1 is the practice mode, and there the menus are left as they are.
                 menuReplay.Enabled = True
                 menuGameOver.Enabled = False
@@ -404,7 +404,7 @@ Partial Public Class frmMain
         Else
             'たぶん対コンピュータを想定、
             '両プレーヤーが置ける場所がない場合、どっちか一方が勝つ
-            If FightStyle = 2 And ComputerNotReverseFlag = -1 Then
+            If FightStyle = FS_COMPUTER And ComputerNotReverseFlag = -1 Then
                 ' In computer play, the computer having no flipping move ends the game as the
                 ' player's win, whatever the piece counts are.
                 GameEndFlag = -1
@@ -427,7 +427,7 @@ Partial Public Class frmMain
                 buttonJunChange.Enabled = False
                 JunMsg.Text = ""
 
-                If FightStyle = 2 Then
+                If FightStyle = FS_COMPUTER Then
                     MsgBox("えー、あたしのコマなくなっちゃったの？！" & vbCrLf & _
                             "信じらんなーい！　えーん。" & vbCrLf & _
                             "あなたの勝ち....。", MsgBoxStyle.Information, MsgBoxTitle)
@@ -436,7 +436,7 @@ Partial Public Class frmMain
                 End If
 
                 '練習モードの場合祝杯はしない
-                If FightStyle <> 1 Then
+                If FightStyle <> FS_RANDOM Then
                     menuReplay.Enabled = True
                     menuGameOver.Enabled = False
                 End If
@@ -446,7 +446,7 @@ Partial Public Class frmMain
                 GameEndFlag = -1
                 buttonJunChange.Enabled = False
                 JunMsg.Text = ""
-                If FightStyle = 2 Then
+                If FightStyle = FS_COMPUTER Then
                     MsgBox("やったね！　全部取れちゃった！" & vbCrLf & _
                             "あたしって結構すごいでしょ！" & vbCrLf & _
                             "あたしの勝ち！", MsgBoxStyle.Information, MsgBoxTitle)
@@ -455,7 +455,7 @@ Partial Public Class frmMain
                 End If
 
                 '練習モードの場合祝杯はしない
-                If FightStyle <> 1 Then
+                If FightStyle <> FS_RANDOM Then
                     menuReplay.Enabled = True
                     menuGameOver.Enabled = False
                 End If
@@ -469,9 +469,9 @@ Partial Public Class frmMain
     Public Sub Jun_Change()
         'SelfSide... 1:白 2:黒
 
-        If SelfSide = 1 Then
-            SelfSide = 2
-            If FightStyle = 2 Then
+        If SelfSide = SIRO Then
+            SelfSide = KURO
+            If FightStyle = FS_COMPUTER Then
                 JunMsg.Text = "●   次はあなたの番よ"
             Else
                 JunMsg.Text = "●   次は黒の番よ"
@@ -480,9 +480,9 @@ Partial Public Class frmMain
         Else
             ' This is white's turn, which in computer play is the computer's turn, so a thinking
             ' remark is shown instead of a turn prompt.
-            SelfSide = 1
+            SelfSide = SIRO
 
-            If FightStyle = 2 Then
+            If FightStyle = FS_COMPUTER Then
                 ' The remark is chosen before the counter moves on, so successive computer turns
                 ' show the three lines in order, starting from 0.
                 Select Case ComputerTubuyaki

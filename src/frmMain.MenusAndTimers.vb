@@ -12,7 +12,7 @@ Partial Public Class frmMain
             menuLebel1.Enabled = False  'レベル選択のメニューを変えられなくする
             menuLebel2.Enabled = False  'レベル選択のメニューを変えられなくする
             FightName.Text = "ランダム試行"
-            FightStyle = 1
+            FightStyle = FS_RANDOM
             menuReplay.Enabled = False  'メニュー制御は全てここで行う
             menuData.Enabled = False  'メニュー制御は全てここで行う
             menuGameOver.Enabled = False  'メニュー制御は全てここで行う
@@ -27,17 +27,17 @@ Partial Public Class frmMain
             menuRandom.Checked = False
             menuComputer.Checked = True
             menuHuman.Checked = False
-            FightStyle = 2
+            FightStyle = FS_COMPUTER
             menuLebel1.Enabled = True  'レベル選択のメニューを変えられるようにする
             menuLebel2.Enabled = True  'レベル選択のメニューを変えられるようにする
             ' The level shown comes from whichever level item is checked. If neither is checked,
             ' FightLevel keeps its previous value.
             If menuLebel1.Checked = True Then
                 FightName.Text = "コンピュータと対戦１"
-                FightLevel = 1
+                FightLevel = FL_LEVEL1
             ElseIf menuLebel2.Checked = True Then
                 FightName.Text = "コンピュータと対戦２"
-                FightLevel = 2
+                FightLevel = FL_LEVEL2
             End If
             menuReplay.Enabled = False  'メニュー制御は全てここで行う
             menuData.Enabled = False  'メニュー制御は全てここで行う
@@ -56,7 +56,7 @@ Partial Public Class frmMain
             menuLebel1.Enabled = False  'レベル選択のメニューを変えられなくする
             menuLebel2.Enabled = False  'レベル選択のメニューを変えられなくする
             FightName.Text = "人間同士の対戦"
-            FightStyle = 3
+            FightStyle = FS_HUMAN
             menuReplay.Enabled = False  'メニュー制御は全てここで行う
             menuData.Enabled = False  'メニュー制御は全てここで行う
             menuData.Enabled = False  'メニュー制御は全てここで行う
@@ -76,7 +76,7 @@ Partial Public Class frmMain
             menuLebel1.Checked = True
             menuLebel2.Checked = False
             FightName.Text = "コンピュータと対戦１"
-            FightLevel = 1
+            FightLevel = FL_LEVEL1
             menuReplay.Enabled = False  'メニュー制御は全てここで行う
             menuData.Enabled = False  'メニュー制御は全てここで行う
             menuGameOver.Enabled = False  'メニュー制御は全てここで行う
@@ -91,7 +91,7 @@ Partial Public Class frmMain
             menuLebel1.Checked = False
             menuLebel2.Checked = True
             FightName.Text = "コンピュータと対戦２"
-            FightLevel = 2
+            FightLevel = FL_LEVEL2
             menuReplay.Enabled = False  'メニュー制御は全てここで行う
             menuData.Enabled = False  'メニュー制御は全てここで行う
             menuGameOver.Enabled = False  'メニュー制御は全てここで行う
@@ -153,8 +153,8 @@ Partial Public Class frmMain
     Private Sub menuGameOver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuGameOver.Click
         Dim i As Integer = MsgBox("ゲームを終了します。ただし対戦履歴は保持されるので、" + System.Environment.NewLine() + _
                                   "この後「データ」や「再現」を見ることができます。", MsgBoxStyle.OkCancel + MsgBoxStyle.Information, MsgBoxTitle)
-        ' MsgBox returns 1 for OK. Cancel leaves the game running.
-        If i = 1 Then
+        ' Cancel leaves the game running.
+        If i = MsgBoxResult.Ok Then
             ' This stops Timer1 from making computer moves. The history is not cleared, so the
             ' data and replay menus still work afterwards.
             GameEndFlag = -1
@@ -191,7 +191,7 @@ Partial Public Class frmMain
             menuRandom.Enabled = True
             menuHuman.Enabled = True
             menuComputer.Enabled = True
-            If FightStyle = 2 Then
+            If FightStyle = FS_COMPUTER Then
                 menuLebel1.Enabled = True
                 menuLebel2.Enabled = True
             End If
@@ -204,12 +204,12 @@ Partial Public Class frmMain
         ' MyReverseFinishedFlag is -1 only after the player's move. Setting it back to 0 at the
         ' end makes the computer move once per player move.
         If GameEndFlag = -1 Then Exit Sub
-        If FightStyle = 2 Then  'コンピュータ対戦モードの時
+        If FightStyle = FS_COMPUTER Then  'コンピュータ対戦モードの時
             If MyReverseFinishedFlag = -1 Then
                 'タイマーのタイミングで若干の遅延を入れればコンピュータの思考ルーチンは必ず変化する
-                If FightLevel = 1 Then
+                If FightLevel = FL_LEVEL1 Then
                     Computer_Brain1()
-                ElseIf FightLevel = 2 Then
+                ElseIf FightLevel = FL_LEVEL2 Then
                     Computer_Brain2()
                 End If
 
@@ -251,7 +251,7 @@ Partial Public Class frmMain
                 menuRandom.Enabled = True  'メニューを変えられるようにする
                 menuHuman.Enabled = True  'メニューを変えられるようにする
                 menuComputer.Enabled = True  'メニューを変えられるようにする
-                If FightStyle = 2 Then
+                If FightStyle = FS_COMPUTER Then
                     menuLebel1.Enabled = True  'メニューを変えられるようにする
                     menuLebel2.Enabled = True  'メニューを変えられるようにする
                 End If
@@ -269,10 +269,10 @@ Partial Public Class frmMain
             ' The stone colour comes only from the move number's parity (odd is black 2, even is
             ' white 1), so the history must hold the moves in alternating order.
             If AgainCount Mod 2 = 0 Then
-                SelfSide = 1
+                SelfSide = SIRO
                 Me.KomaObj(i, j).image = siroImage
             Else
-                SelfSide = 2
+                SelfSide = KURO
                 Me.KomaObj(i, j).image = kuroImage
             End If
 
@@ -296,7 +296,7 @@ Partial Public Class frmMain
                 menuRandom.Enabled = True  'メニューを変えられるようにする
                 menuHuman.Enabled = True  'メニューを変えられるようにする
                 menuComputer.Enabled = True  'メニューを変えられるようにする
-                If FightStyle = 2 Then
+                If FightStyle = FS_COMPUTER Then
                     menuLebel1.Enabled = True  'メニューを変えられるようにする
                     menuLebel2.Enabled = True  'メニューを変えられるようにする
                 End If
@@ -365,7 +365,7 @@ Partial Public Class frmMain
         Me.KomaObj(1, 7) = Koma17 : Me.KomaObj(2, 7) = Koma27 : Me.KomaObj(3, 7) = Koma37 : Me.KomaObj(4, 7) = Koma47 : Me.KomaObj(5, 7) = Koma57 : Me.KomaObj(6, 7) = Koma67 : Me.KomaObj(7, 7) = Koma77 : Me.KomaObj(8, 7) = Koma87
         Me.KomaObj(1, 8) = Koma18 : Me.KomaObj(2, 8) = Koma28 : Me.KomaObj(3, 8) = Koma38 : Me.KomaObj(4, 8) = Koma48 : Me.KomaObj(5, 8) = Koma58 : Me.KomaObj(6, 8) = Koma68 : Me.KomaObj(7, 8) = Koma78 : Me.KomaObj(8, 8) = Koma88
 
-        FightStyle = 1  'デフォルトはランダム試行
+        FightStyle = FS_RANDOM  'デフォルトはランダム試行
         Me.menuLebel1.Enabled = False : Me.menuLebel2.Enabled = False
         Game_History_Clear()
         Siro_Kuro_Count()
@@ -379,7 +379,7 @@ Partial Public Class frmMain
             For j = 1 To 8
                 Me.KomaObj(i, j).image = nasiImage
                 Me.KomaObj(i, j).BackColor = Color.White
-                GameData(i, j) = 0
+                GameData(i, j) = NASI
             Next j
         Next i
 
@@ -390,7 +390,7 @@ Partial Public Class frmMain
         Me.KomaObj(5, 5).image = siroImage
         ' 1 is the white (siro) stone and 2 is the black (kuro) stone. The four centre squares
         ' start in the standard diagonal pattern.
-        GameData(4, 4) = 1 : GameData(5, 4) = 2 : GameData(4, 5) = 2 : GameData(5, 5) = 1
+        GameData(4, 4) = SIRO : GameData(5, 4) = KURO : GameData(4, 5) = KURO : GameData(5, 5) = SIRO
 
         ' The cursor always restarts at A1, highlighted in light yellow.
         Koma11.BackColor = Color.FromArgb(255, 255, 128)
@@ -403,7 +403,7 @@ Partial Public Class frmMain
 
         MyReverseFinishedFlag = 0
         GameEndFlag = 0
-        If FightStyle = 1 Then  'ランダムモード対戦の時
+        If FightStyle = FS_RANDOM Then  'ランダムモード対戦の時
             buttonJunChange.Enabled = True
             menuReplay.Enabled = False  'メニュー全ての再現を不可能なものにする
             menuData.Enabled = False  'メニューデータを全て不可能にする
@@ -422,8 +422,8 @@ Partial Public Class frmMain
             AgainCount = 1
         End If
         ' Black always moves first.
-        SelfSide = 2  '黒石をセットする
-        If FightStyle = 2 Then  'コンピュータ対戦の時
+        SelfSide = KURO  '黒石をセットする
+        If FightStyle = FS_COMPUTER Then  'コンピュータ対戦の時
             JunMsg.Text = "●   次はあなたの番よ"
             ComputerTubuyaki = 0
         Else

@@ -32,7 +32,7 @@ Partial Public Class frmMain
         End If
 
         'コンピュータの反則アクション
-        If FightStyle = 2 Then
+        If FightStyle = FS_COMPUTER Then
             ' In computer mode a pass by Computer_Brain1 leaves this set, and every call is
             ' refused while it stays set.
             If ComputerNotReverseFlag = True Then
@@ -50,10 +50,10 @@ Partial Public Class frmMain
 
         ' CheckSide is the colour that can be captured. Any MySide other than 1 is treated as side
         ' 2, with flips drawn using kuroImage.
-        If MySide = 1 Then
-            CheckSide = 2
+        If MySide = SIRO Then
+            CheckSide = KURO
         Else
-            CheckSide = 1
+            CheckSide = SIRO
         End If
 
         'カーソルの場所を算出
@@ -98,7 +98,7 @@ Partial Public Class frmMain
                     For counter = 1 To Flag_ReverseCheck
                         checkLocX = checkLocX - 1
 
-                        If MySide = 1 Then
+                        If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
                             KomaObj(checkLocX, checkLocY).image = kuroImage
@@ -146,7 +146,7 @@ Partial Public Class frmMain
                         checkLocX = checkLocX - CInt(1)
                         checkLocY = checkLocY - CInt(1)
 
-                        If MySide = 1 Then
+                        If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
                             KomaObj(checkLocX, checkLocY).image = kuroImage
@@ -183,7 +183,7 @@ Partial Public Class frmMain
                     For counter = 1 To Flag_ReverseCheck
                         checkLocY = checkLocY - CInt(1)
 
-                        If MySide = 1 Then
+                        If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
                             KomaObj(checkLocX, checkLocY).image = kuroImage
@@ -227,7 +227,7 @@ Partial Public Class frmMain
                         checkLocX = checkLocX + CInt(1)
                         checkLocY = checkLocY - CInt(1)
 
-                        If MySide = 1 Then
+                        If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
                             KomaObj(checkLocX, checkLocY).image = kuroImage
@@ -266,7 +266,7 @@ Partial Public Class frmMain
                     For counter = 1 To Flag_ReverseCheck
                         checkLocX = checkLocX + CInt(1)
 
-                        If MySide = 1 Then
+                        If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
                             KomaObj(checkLocX, checkLocY).image = kuroImage
@@ -309,7 +309,7 @@ Partial Public Class frmMain
                         checkLocX = checkLocX + CInt(1)
                         checkLocY = checkLocY + CInt(1)
 
-                        If MySide = 1 Then
+                        If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
                             KomaObj(checkLocX, checkLocY).image = kuroImage
@@ -346,7 +346,7 @@ Partial Public Class frmMain
                     For counter = 1 To Flag_ReverseCheck
                         checkLocY = checkLocY + CInt(1)
 
-                        If MySide = 1 Then
+                        If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
                             KomaObj(checkLocX, checkLocY).image = kuroImage
@@ -388,7 +388,7 @@ Partial Public Class frmMain
                         checkLocX = checkLocX - CInt(1)
                         checkLocY = checkLocY + CInt(1)
 
-                        If MySide = 1 Then
+                        If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
                         Else
                             KomaObj(checkLocX, checkLocY).image = kuroImage
@@ -415,7 +415,7 @@ Partial Public Class frmMain
             If GameEndFlag = False Then
                 MsgBox("リバースできません", MsgBoxStyle.Exclamation, MsgBoxTitle)
                 KomaObj(TempX, TempY).image = nasiImage
-                GameData(TempX, TempY) = 0
+                GameData(TempX, TempY) = NASI
             End If
             Return False
         Else
@@ -456,7 +456,7 @@ Partial Public Class frmMain
             For j = 1 To 8
 
                 'すべてのマス目をv0.5ぐらいに
-                If GameData(i, j) = 0 Then
+                If GameData(i, j) = NASI Then
 
                     '反転数初期化
                     hanten = 0
@@ -482,14 +482,14 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(xloc, j) = 1 Then
+                        If GameData(xloc, j) = SIRO Then
                             'ここに取れば相手の駒を引っくり返せる
                             '手持ち数あればそれぷらすする
                             If hantens Then
                                 hanten = hanten + hantens
                             End If
                             Exit For
-                        ElseIf GameData(xloc, j) = 2 Then
+                        ElseIf GameData(xloc, j) = KURO Then
                             hantens = hantens + CInt(1)
                         Else
                             '自分しか探索しないので相手はそこ探索してない
@@ -514,14 +514,14 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(xloc, yloc) = 1 Then
+                        If GameData(xloc, yloc) = SIRO Then
                             'ここに取れば相手の駒を引っくり返せる
                             '手持ち数あればそれぷらすする
                             If hantens Then
                                 hanten = hanten + hantens
                             End If
                             Exit For
-                        ElseIf GameData(xloc, yloc) = 2 Then
+                        ElseIf GameData(xloc, yloc) = KURO Then
                             hantens = hantens + CInt(1)
                         Else
                             '自分しか探索しないので相手はそこ探索してない
@@ -539,14 +539,14 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(i, yloc) = 1 Then
+                        If GameData(i, yloc) = SIRO Then
                             'ここに取れば相手の駒を引っくり返せる
                             '手持ち数あればそれぷらすする
                             If hantens Then
                                 hanten = hanten + hantens
                             End If
                             Exit For
-                        ElseIf GameData(i, yloc) = 2 Then
+                        ElseIf GameData(i, yloc) = KURO Then
                             hantens = hantens + CInt(1)
                         Else
                             '自分しか探索しないので相手はそこ探索してない
@@ -571,14 +571,14 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(xloc, yloc) = 1 Then
+                        If GameData(xloc, yloc) = SIRO Then
                             'ここに取れば相手の駒を引っくり返せる
                             '手持ち数あればそれぷらすする
                             If hantens Then
                                 hanten = hanten + hantens
                             End If
                             Exit For
-                        ElseIf GameData(xloc, yloc) = 2 Then
+                        ElseIf GameData(xloc, yloc) = KURO Then
                             hantens = hantens + CInt(1)
                         Else
                             '自分しか探索しないので相手はそこ探索してない
@@ -596,14 +596,14 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(xloc, j) = 1 Then
+                        If GameData(xloc, j) = SIRO Then
                             'ここに取れば相手の駒を引っくり返せる
                             '手持ち数あればそれぷらすする
                             If hantens Then
                                 hanten = hanten + hantens
                             End If
                             Exit For
-                        ElseIf GameData(xloc, j) = 2 Then
+                        ElseIf GameData(xloc, j) = KURO Then
                             hantens = hantens + CInt(1)
                         Else
                             '自分しか探索しないので相手はそこ探索してない
@@ -628,14 +628,14 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(xloc, yloc) = 1 Then
+                        If GameData(xloc, yloc) = SIRO Then
                             'ここに取れば相手の駒を引っくり返せる
                             '手持ち数あればそれぷらすする
                             If hantens Then
                                 hanten = hanten + hantens
                             End If
                             Exit For
-                        ElseIf GameData(xloc, yloc) = 2 Then
+                        ElseIf GameData(xloc, yloc) = KURO Then
                             hantens = hantens + CInt(1)
                         Else
                             '自分しか探索しないので相手はそこ探索してない
@@ -654,14 +654,14 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(i, yloc) = 1 Then
+                        If GameData(i, yloc) = SIRO Then
                             'ここに取れば相手の駒を引っくり返せる
                             '手持ち数あればそれぷらすする
                             If hantens Then
                                 hanten = hanten + hantens
                             End If
                             Exit For
-                        ElseIf GameData(i, yloc) = 2 Then
+                        ElseIf GameData(i, yloc) = KURO Then
                             hantens = hantens + CInt(1)
                         Else
                             '自分しか探索しないので相手はそこ探索してない
@@ -686,14 +686,14 @@ Partial Public Class frmMain
                             Exit For
                         End If
 
-                        If GameData(xloc, yloc) = 1 Then
+                        If GameData(xloc, yloc) = SIRO Then
                             'ここに取れば相手の駒を引っくり返せる
                             '手持ち数あればそれぷらすする
                             If hantens Then
                                 hanten = hanten + hantens
                             End If
                             Exit For
-                        ElseIf GameData(xloc, yloc) = 2 Then
+                        ElseIf GameData(xloc, yloc) = KURO Then
                             hantens = hantens + CInt(1)
                         Else
                             '自分しか探索しないので相手はそこ探索してない
@@ -741,7 +741,7 @@ Partial Public Class frmMain
         KomaObj(KomaX, KomaY).image = siroImage
         ' Check_and_Reverse takes its square from CursorObj's name, so the cursor is moved onto
         ' the new piece before any flipping is done for it.
-        GameData(KomaX, KomaY) = 1
+        GameData(KomaX, KomaY) = SIRO
 
         'カーソルの位置を移動
         CursorObj = KomaObj(KomaX, KomaY)
