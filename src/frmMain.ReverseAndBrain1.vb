@@ -86,7 +86,7 @@ Partial Public Class frmMain
             Dim frzX As Integer = checkLocX - i
             ' Row 0 is past the edge. The equality test relies on the start being within 1 to 8,
             ' because from row 1 the first step already gives 0.
-            If frzX = CInt(0) Then
+            If frzX = 0 Then
                 Exit For
             End If
             If GameData(frzX, checkLocY) = MySide Then
@@ -121,7 +121,7 @@ Partial Public Class frmMain
         Next
 
         '左上
-        Flag_ReverseCheck = CInt(0)
+        Flag_ReverseCheck = 0
         ' The previous direction's flip loop may have moved checkLocX and checkLocY, and the count
         ' is zeroed just above, so each direction starts fresh from the placed square.
         checkLocX = TempX
@@ -130,12 +130,12 @@ Partial Public Class frmMain
             '盤面外をチェックしているかchk
             Dim frzX As Integer = checkLocX - i
             ' A diagonal stops on whichever coordinate leaves the board first.
-            If frzX = CInt(0) Then
+            If frzX = 0 Then
                 Exit For
             End If
 
             Dim frzY As Integer = checkLocY - i
-            If frzY = CInt(0) Then
+            If frzY = 0 Then
                 Exit For
             End If
 
@@ -143,8 +143,8 @@ Partial Public Class frmMain
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
-                        checkLocX = checkLocX - CInt(1)
-                        checkLocY = checkLocY - CInt(1)
+                        checkLocX = checkLocX - 1
+                        checkLocY = checkLocY - 1
 
                         If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
@@ -159,7 +159,7 @@ Partial Public Class frmMain
                 Exit For
             Else
                 If GameData(frzX, frzY) = CheckSide Then
-                    Flag_ReverseCheck = Flag_ReverseCheck + CInt(1)
+                    Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
                 End If
@@ -167,13 +167,13 @@ Partial Public Class frmMain
         Next
 
         '左
-        Flag_ReverseCheck = CInt(0)
+        Flag_ReverseCheck = 0
         checkLocX = TempX
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
             Dim frzY As Integer = checkLocY - i
-            If frzY = CInt(0) Then
+            If frzY = 0 Then
                 Exit For
             End If
 
@@ -181,7 +181,7 @@ Partial Public Class frmMain
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
-                        checkLocY = checkLocY - CInt(1)
+                        checkLocY = checkLocY - 1
 
                         If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
@@ -196,7 +196,7 @@ Partial Public Class frmMain
                 Exit For
             Else
                 If GameData(checkLocX, frzY) = CheckSide Then
-                    Flag_ReverseCheck = Flag_ReverseCheck + CInt(1)
+                    Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
                 End If
@@ -204,19 +204,19 @@ Partial Public Class frmMain
         Next
 
         '右上
-        Flag_ReverseCheck = CInt(0)
+        Flag_ReverseCheck = 0
         checkLocX = TempX
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
             Dim frzX As Integer = checkLocX + i
             ' For increasing indices, 9 is the first square past the edge.
-            If frzX = CInt(9) Then
+            If frzX = 9 Then
                 Exit For
             End If
 
             Dim frzY As Integer = checkLocY - i
-            If frzY = CInt(0) Then
+            If frzY = 0 Then
                 Exit For
             End If
 
@@ -224,8 +224,8 @@ Partial Public Class frmMain
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
-                        checkLocX = checkLocX + CInt(1)
-                        checkLocY = checkLocY - CInt(1)
+                        checkLocX = checkLocX + 1
+                        checkLocY = checkLocY - 1
 
                         If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
@@ -240,7 +240,7 @@ Partial Public Class frmMain
                 Exit For
             Else
                 If GameData(frzX, frzY) = CheckSide Then
-                    Flag_ReverseCheck = Flag_ReverseCheck + CInt(1)
+                    Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
                 End If
@@ -250,13 +250,13 @@ Partial Public Class frmMain
         'したひだりは X:-1 Y:+1
 
         '右
-        Flag_ReverseCheck = CInt(0)
+        Flag_ReverseCheck = 0
         checkLocX = TempX
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
             Dim frzX As Integer = checkLocX + i
-            If frzX = CInt(9) Then
+            If frzX = 9 Then
                 Exit For
             End If
 
@@ -264,7 +264,7 @@ Partial Public Class frmMain
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
-                        checkLocX = checkLocX + CInt(1)
+                        checkLocX = checkLocX + 1
 
                         If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
@@ -279,7 +279,7 @@ Partial Public Class frmMain
                 Exit For
             Else
                 If GameData(frzX, checkLocY) = CheckSide Then
-                    Flag_ReverseCheck = Flag_ReverseCheck + CInt(1)
+                    Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
                 End If
@@ -287,18 +287,18 @@ Partial Public Class frmMain
         Next
 
         '右下
-        Flag_ReverseCheck = CInt(0)
+        Flag_ReverseCheck = 0
         checkLocX = TempX
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
             Dim frzX As Integer = checkLocX + i
-            If frzX = CInt(9) Then
+            If frzX = 9 Then
                 Exit For
             End If
 
             Dim frzY As Integer = checkLocY + i
-            If frzY = CInt(9) Then
+            If frzY = 9 Then
                 Exit For
             End If
 
@@ -306,8 +306,8 @@ Partial Public Class frmMain
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
-                        checkLocX = checkLocX + CInt(1)
-                        checkLocY = checkLocY + CInt(1)
+                        checkLocX = checkLocX + 1
+                        checkLocY = checkLocY + 1
 
                         If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
@@ -322,7 +322,7 @@ Partial Public Class frmMain
                 Exit For
             Else
                 If GameData(frzX, frzY) = CheckSide Then
-                    Flag_ReverseCheck = Flag_ReverseCheck + CInt(1)
+                    Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
                 End If
@@ -331,20 +331,20 @@ Partial Public Class frmMain
 
 
         '下
-        Flag_ReverseCheck = CInt(0)
+        Flag_ReverseCheck = 0
         checkLocX = TempX
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
             Dim frzY As Integer = checkLocY + i
-            If frzY = CInt(9) Then
+            If frzY = 9 Then
                 Exit For
             End If
             If GameData(checkLocX, frzY) = MySide Then
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
-                        checkLocY = checkLocY + CInt(1)
+                        checkLocY = checkLocY + 1
 
                         If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
@@ -359,7 +359,7 @@ Partial Public Class frmMain
                 Exit For
             Else
                 If GameData(checkLocX, frzY) = CheckSide Then
-                    Flag_ReverseCheck = Flag_ReverseCheck + CInt(1)
+                    Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
                 End If
@@ -367,17 +367,17 @@ Partial Public Class frmMain
         Next
 
         '左下
-        Flag_ReverseCheck = CInt(0)
+        Flag_ReverseCheck = 0
         checkLocX = TempX
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
             Dim frzX As Integer = checkLocX - i
-            If frzX = CInt(0) Then
+            If frzX = 0 Then
                 Exit For
             End If
             Dim frzY As Integer = checkLocY + i
-            If frzY = CInt(9) Then
+            If frzY = 9 Then
                 Exit For
             End If
 
@@ -385,8 +385,8 @@ Partial Public Class frmMain
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
-                        checkLocX = checkLocX - CInt(1)
-                        checkLocY = checkLocY + CInt(1)
+                        checkLocX = checkLocX - 1
+                        checkLocY = checkLocY + 1
 
                         If MySide = SIRO Then
                             KomaObj(checkLocX, checkLocY).image = siroImage
@@ -401,7 +401,7 @@ Partial Public Class frmMain
                 Exit For
             Else
                 If GameData(frzX, frzY) = CheckSide Then
-                    Flag_ReverseCheck = Flag_ReverseCheck + CInt(1)
+                    Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
                 End If
@@ -478,7 +478,7 @@ Partial Public Class frmMain
                         xloc = i - k
                         '盤面外なのは見るに値しない
                         '(ex. a1のとき、x0,y1 など)
-                        If xloc = CInt(0) Then
+                        If xloc = 0 Then
                             Exit For
                         End If
 
@@ -490,7 +490,7 @@ Partial Public Class frmMain
                             End If
                             Exit For
                         ElseIf GameData(xloc, j) = KURO Then
-                            hantens = hantens + CInt(1)
+                            hantens = hantens + 1
                         Else
                             '自分しか探索しないので相手はそこ探索してない
                             Exit For
@@ -503,14 +503,14 @@ Partial Public Class frmMain
                         xloc = i - k
                         '盤面外なのは見るに値しない
                         '(ex. a1のとき、x0,y1 など)
-                        If xloc = CInt(0) Then
+                        If xloc = 0 Then
                             Exit For
                         End If
 
                         yloc = j - k
                         '盤面外なのは見るに値しない
                         '(ex. a1のとき、x0,y1 など)
-                        If yloc = CInt(0) Then
+                        If yloc = 0 Then
                             Exit For
                         End If
 
@@ -522,7 +522,7 @@ Partial Public Class frmMain
                             End If
                             Exit For
                         ElseIf GameData(xloc, yloc) = KURO Then
-                            hantens = hantens + CInt(1)
+                            hantens = hantens + 1
                         Else
                             '自分しか探索しないので相手はそこ探索してない
                             Exit For
@@ -535,7 +535,7 @@ Partial Public Class frmMain
                         yloc = j - k
                         '盤面外なのは見るに値しない
                         '(ex. a1のとき、x0,y1 など)
-                        If yloc = CInt(0) Then
+                        If yloc = 0 Then
                             Exit For
                         End If
 
@@ -547,7 +547,7 @@ Partial Public Class frmMain
                             End If
                             Exit For
                         ElseIf GameData(i, yloc) = KURO Then
-                            hantens = hantens + CInt(1)
+                            hantens = hantens + 1
                         Else
                             '自分しか探索しないので相手はそこ探索してない
                             Exit For
@@ -560,14 +560,14 @@ Partial Public Class frmMain
                         xloc = i + k
                         '盤面外なのは見るに値しない
                         '(ex. a1のとき、x0,y1 など)
-                        If xloc = CInt(9) Then
+                        If xloc = 9 Then
                             Exit For
                         End If
 
                         yloc = j - k
                         '盤面外なのは見るに値しない
                         '(ex. a1のとき、x0,y1 など)
-                        If yloc = CInt(0) Then
+                        If yloc = 0 Then
                             Exit For
                         End If
 
@@ -579,7 +579,7 @@ Partial Public Class frmMain
                             End If
                             Exit For
                         ElseIf GameData(xloc, yloc) = KURO Then
-                            hantens = hantens + CInt(1)
+                            hantens = hantens + 1
                         Else
                             '自分しか探索しないので相手はそこ探索してない
                             Exit For
@@ -592,7 +592,7 @@ Partial Public Class frmMain
                         xloc = i + k
                         '盤面外なのは見るに値しない
                         '(ex. a1のとき、x0,y1 など)
-                        If xloc = CInt(9) Then
+                        If xloc = 9 Then
                             Exit For
                         End If
 
@@ -604,7 +604,7 @@ Partial Public Class frmMain
                             End If
                             Exit For
                         ElseIf GameData(xloc, j) = KURO Then
-                            hantens = hantens + CInt(1)
+                            hantens = hantens + 1
                         Else
                             '自分しか探索しないので相手はそこ探索してない
                             Exit For
@@ -617,14 +617,14 @@ Partial Public Class frmMain
                         xloc = i + k
                         '盤面外なのは見るに値しない
                         '(ex. a1のとき、x0,y1 など)
-                        If xloc = CInt(9) Then
+                        If xloc = 9 Then
                             Exit For
                         End If
 
                         yloc = j + k
                         '盤面外なのは見るに値しない
                         '(ex. a1のとき、x0,y1 など)
-                        If yloc = CInt(9) Then
+                        If yloc = 9 Then
                             Exit For
                         End If
 
@@ -636,7 +636,7 @@ Partial Public Class frmMain
                             End If
                             Exit For
                         ElseIf GameData(xloc, yloc) = KURO Then
-                            hantens = hantens + CInt(1)
+                            hantens = hantens + 1
                         Else
                             '自分しか探索しないので相手はそこ探索してない
                             Exit For
@@ -650,7 +650,7 @@ Partial Public Class frmMain
                         yloc = j + k
                         '盤面外なのは見るに値しない
                         '(ex. a1のとき、x0,y1 など)
-                        If yloc = CInt(9) Then
+                        If yloc = 9 Then
                             Exit For
                         End If
 
@@ -662,7 +662,7 @@ Partial Public Class frmMain
                             End If
                             Exit For
                         ElseIf GameData(i, yloc) = KURO Then
-                            hantens = hantens + CInt(1)
+                            hantens = hantens + 1
                         Else
                             '自分しか探索しないので相手はそこ探索してない
                             Exit For
@@ -675,14 +675,14 @@ Partial Public Class frmMain
                         xloc = i - k
                         '盤面外なのは見るに値しない
                         '(ex. a1のとき、x0,y1 など)
-                        If xloc = CInt(0) Then
+                        If xloc = 0 Then
                             Exit For
                         End If
 
                         yloc = j + k
                         '盤面外なのは見るに値しない
                         '(ex. a1のとき、x0,y1 など)
-                        If yloc = CInt(9) Then
+                        If yloc = 9 Then
                             Exit For
                         End If
 
@@ -694,7 +694,7 @@ Partial Public Class frmMain
                             End If
                             Exit For
                         ElseIf GameData(xloc, yloc) = KURO Then
-                            hantens = hantens + CInt(1)
+                            hantens = hantens + 1
                         Else
                             '自分しか探索しないので相手はそこ探索してない
                             Exit For
@@ -702,7 +702,7 @@ Partial Public Class frmMain
                     Next
 
                     'もし最大以上の場所が見つかったら、書き換え
-                    If CInt(hantenMax) < CInt(hanten) Then
+                    If hantenMax < hanten Then
                         ' The comparison is strict and starts from 0, so a square that captures
                         ' nothing is never picked. On a tie, the first square in scan order is
                         ' kept: lowest row, then lowest column.
@@ -720,7 +720,7 @@ Partial Public Class frmMain
         ' KomaX and KomaY start at 0 and change only when a capture is found, so 0,0 means there
         ' is no legal move. The flag is left set so Check_and_Reverse refuses, and the board is
         ' not touched.
-        If KomaX = CInt(0) And KomaY = CInt(0) Then
+        If KomaX = 0 And KomaY = 0 Then
             ComputerNotReverseFlag = True
             Exit Sub
         End If
@@ -729,7 +729,7 @@ Partial Public Class frmMain
         ' Adding 16 to Asc of the row's digit turns 1 to 8 into A to H. For example, row 3 gives
         ' Asc("3") = 51, 51 + 16 = 67, which is "C". Str puts a leading space before the column
         ' number.
-        CursorLoc.Text = "カーソル（" + Chr(Asc(KomaX) + CInt(16)) + ", " + Str(KomaY) + "）"
+        CursorLoc.Text = "カーソル（" + Chr(Asc(KomaX) + 16) + ", " + Str(KomaY) + "）"
         '以前カーソルがあった駒を元に戻す
         If KomaObj(KomaX, KomaY).Name <> CursorObj.Name Then
             ' Skipped when the chosen square is already the cursor, because otherwise the
