@@ -43,7 +43,7 @@ Partial Public Class frmMain
         '=====ひっくり返すアクション処理=====
 
         'ひっくり返す判定
-        Dim kuroFlag As Integer = 0
+        Dim reverseFlag As Integer = 0
 
         'チェックするコマの色
         Dim CheckSide As Integer
@@ -83,13 +83,13 @@ Partial Public Class frmMain
         ' CheckSide at rows 4 and 3 and MySide at row 2 flips 2 pieces.
         For i = 1 To 8
             '盤面外をチェックしているかchk
-            Dim frzX As Integer = checkLocX - i
+            Dim nextLocX As Integer = checkLocX - i
             ' Row 0 is past the edge. The equality test relies on the start being within 1 to 8,
             ' because from row 1 the first step already gives 0.
-            If frzX = 0 Then
+            If nextLocX = 0 Then
                 Exit For
             End If
-            If GameData(frzX, checkLocY) = MySide Then
+            If GameData(nextLocX, checkLocY) = MySide Then
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     ' Step back out from the placed square, turning exactly the counted pieces.
@@ -108,11 +108,11 @@ Partial Public Class frmMain
                     Next
                     ' One captured direction is enough to make the move legal. The remaining
                     ' directions are still scanned and flipped.
-                    kuroFlag = True
+                    reverseFlag = True
                 End If
                 Exit For
             Else
-                If GameData(frzX, checkLocY) = CheckSide Then
+                If GameData(nextLocX, checkLocY) = CheckSide Then
                     Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
@@ -128,18 +128,18 @@ Partial Public Class frmMain
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
-            Dim frzX As Integer = checkLocX - i
+            Dim nextLocX As Integer = checkLocX - i
             ' A diagonal stops on whichever coordinate leaves the board first.
-            If frzX = 0 Then
+            If nextLocX = 0 Then
                 Exit For
             End If
 
-            Dim frzY As Integer = checkLocY - i
-            If frzY = 0 Then
+            Dim nextLocY As Integer = checkLocY - i
+            If nextLocY = 0 Then
                 Exit For
             End If
 
-            If GameData(frzX, frzY) = MySide Then
+            If GameData(nextLocX, nextLocY) = MySide Then
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
@@ -154,11 +154,11 @@ Partial Public Class frmMain
 
                         GameData(checkLocX, checkLocY) = MySide
                     Next
-                    kuroFlag = True
+                    reverseFlag = True
                 End If
                 Exit For
             Else
-                If GameData(frzX, frzY) = CheckSide Then
+                If GameData(nextLocX, nextLocY) = CheckSide Then
                     Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
@@ -172,12 +172,12 @@ Partial Public Class frmMain
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
-            Dim frzY As Integer = checkLocY - i
-            If frzY = 0 Then
+            Dim nextLocY As Integer = checkLocY - i
+            If nextLocY = 0 Then
                 Exit For
             End If
 
-            If GameData(checkLocX, frzY) = MySide Then
+            If GameData(checkLocX, nextLocY) = MySide Then
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
@@ -191,11 +191,11 @@ Partial Public Class frmMain
 
                         GameData(checkLocX, checkLocY) = MySide
                     Next
-                    kuroFlag = True
+                    reverseFlag = True
                 End If
                 Exit For
             Else
-                If GameData(checkLocX, frzY) = CheckSide Then
+                If GameData(checkLocX, nextLocY) = CheckSide Then
                     Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
@@ -209,18 +209,18 @@ Partial Public Class frmMain
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
-            Dim frzX As Integer = checkLocX + i
+            Dim nextLocX As Integer = checkLocX + i
             ' For increasing indices, 9 is the first square past the edge.
-            If frzX = 9 Then
+            If nextLocX = 9 Then
                 Exit For
             End If
 
-            Dim frzY As Integer = checkLocY - i
-            If frzY = 0 Then
+            Dim nextLocY As Integer = checkLocY - i
+            If nextLocY = 0 Then
                 Exit For
             End If
 
-            If GameData(frzX, frzY) = MySide Then
+            If GameData(nextLocX, nextLocY) = MySide Then
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
@@ -235,11 +235,11 @@ Partial Public Class frmMain
 
                         GameData(checkLocX, checkLocY) = MySide
                     Next
-                    kuroFlag = True
+                    reverseFlag = True
                 End If
                 Exit For
             Else
-                If GameData(frzX, frzY) = CheckSide Then
+                If GameData(nextLocX, nextLocY) = CheckSide Then
                     Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
@@ -255,12 +255,12 @@ Partial Public Class frmMain
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
-            Dim frzX As Integer = checkLocX + i
-            If frzX = 9 Then
+            Dim nextLocX As Integer = checkLocX + i
+            If nextLocX = 9 Then
                 Exit For
             End If
 
-            If GameData(frzX, checkLocY) = MySide Then
+            If GameData(nextLocX, checkLocY) = MySide Then
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
@@ -274,11 +274,11 @@ Partial Public Class frmMain
 
                         GameData(checkLocX, checkLocY) = MySide
                     Next
-                    kuroFlag = True
+                    reverseFlag = True
                 End If
                 Exit For
             Else
-                If GameData(frzX, checkLocY) = CheckSide Then
+                If GameData(nextLocX, checkLocY) = CheckSide Then
                     Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
@@ -292,17 +292,17 @@ Partial Public Class frmMain
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
-            Dim frzX As Integer = checkLocX + i
-            If frzX = 9 Then
+            Dim nextLocX As Integer = checkLocX + i
+            If nextLocX = 9 Then
                 Exit For
             End If
 
-            Dim frzY As Integer = checkLocY + i
-            If frzY = 9 Then
+            Dim nextLocY As Integer = checkLocY + i
+            If nextLocY = 9 Then
                 Exit For
             End If
 
-            If GameData(frzX, frzY) = MySide Then
+            If GameData(nextLocX, nextLocY) = MySide Then
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
@@ -317,11 +317,11 @@ Partial Public Class frmMain
 
                         GameData(checkLocX, checkLocY) = MySide
                     Next
-                    kuroFlag = True
+                    reverseFlag = True
                 End If
                 Exit For
             Else
-                If GameData(frzX, frzY) = CheckSide Then
+                If GameData(nextLocX, nextLocY) = CheckSide Then
                     Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
@@ -336,11 +336,11 @@ Partial Public Class frmMain
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
-            Dim frzY As Integer = checkLocY + i
-            If frzY = 9 Then
+            Dim nextLocY As Integer = checkLocY + i
+            If nextLocY = 9 Then
                 Exit For
             End If
-            If GameData(checkLocX, frzY) = MySide Then
+            If GameData(checkLocX, nextLocY) = MySide Then
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
@@ -354,11 +354,11 @@ Partial Public Class frmMain
 
                         GameData(checkLocX, checkLocY) = MySide
                     Next
-                    kuroFlag = True
+                    reverseFlag = True
                 End If
                 Exit For
             Else
-                If GameData(checkLocX, frzY) = CheckSide Then
+                If GameData(checkLocX, nextLocY) = CheckSide Then
                     Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
@@ -372,16 +372,16 @@ Partial Public Class frmMain
         checkLocY = TempY
         For i = 1 To 8
             '盤面外をチェックしているかchk
-            Dim frzX As Integer = checkLocX - i
-            If frzX = 0 Then
+            Dim nextLocX As Integer = checkLocX - i
+            If nextLocX = 0 Then
                 Exit For
             End If
-            Dim frzY As Integer = checkLocY + i
-            If frzY = 9 Then
+            Dim nextLocY As Integer = checkLocY + i
+            If nextLocY = 9 Then
                 Exit For
             End If
 
-            If GameData(frzX, frzY) = MySide Then
+            If GameData(nextLocX, nextLocY) = MySide Then
                 If Flag_ReverseCheck Then
                     Dim counter As Integer
                     For counter = 1 To Flag_ReverseCheck
@@ -396,11 +396,11 @@ Partial Public Class frmMain
 
                         GameData(checkLocX, checkLocY) = MySide
                     Next
-                    kuroFlag = True
+                    reverseFlag = True
                 End If
                 Exit For
             Else
-                If GameData(frzX, frzY) = CheckSide Then
+                If GameData(nextLocX, nextLocY) = CheckSide Then
                     Flag_ReverseCheck = Flag_ReverseCheck + 1
                 Else
                     Exit For
@@ -411,7 +411,7 @@ Partial Public Class frmMain
         ' Nothing was captured in any direction, so the piece at the cursor is taken back by
         ' clearing both its picture and GameData. After the game has ended the square is left as
         ' it is, and only False is returned.
-        If kuroFlag = False Then
+        If reverseFlag = False Then
             If GameEndFlag = False Then
                 MsgBox("リバースできません", MsgBoxStyle.Exclamation, MsgBoxTitle)
                 KomaObj(TempX, TempY).image = nasiImage
