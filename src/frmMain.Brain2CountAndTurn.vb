@@ -332,27 +332,27 @@ Partial Public Class frmMain
     '白コマ・黒コマ-->カウント機能(まとめ)
     Public Sub Siro_Kuro_Count()
         'ローカル変数
-        Dim x, y, n, m, i As Integer
+        Dim x, y, siroCnt, kuroCnt, nasiCnt As Integer
         '縦列
         For x = 1 To 8
             '横行
             For y = 1 To 8
-                ' Any value other than 1 or 2 is counted as empty, so n + m + i is always 64.
+                ' Any value other than 1 or 2 is counted as empty, so the three counts always add up to 64.
                 If GameData(x, y) = SIRO Then
-                    n = n + 1
+                    siroCnt = siroCnt + 1
                 Else
                     If GameData(x, y) = KURO Then
-                        m = m + 1
+                        kuroCnt = kuroCnt + 1
                     Else
-                        i = i + 1
+                        nasiCnt = nasiCnt + 1
                     End If
                 End If
             Next y
         Next x
 
-        WCnt.Text = n
-        BCnt.Text = m
-        RCnt.Text = i
+        WCnt.Text = siroCnt
+        BCnt.Text = kuroCnt
+        RCnt.Text = nasiCnt
 
         '品切れ修正、もう一度の場合バスする
         If AgainFlag = -1 Then
@@ -362,21 +362,21 @@ Partial Public Class frmMain
         End If
 
         '全部埋まった？
-        If n + m = 64 Then
+        If siroCnt + kuroCnt = 64 Then
             'ゲームオーバーの場合、それ以上動かせないようにする
             GameEndFlag = -1
             buttonJunChange.Enabled = False
             JunMsg.Text = ""
 
             ' In computer play the computer is white, so fewer white pieces means the player won.
-            If n < m Then
+            If siroCnt < kuroCnt Then
                 If FightStyle = FS_COMPUTER Then
                     MsgBox("やだー、負けちゃったぁ。" & vbCrLf & _
                     "あなたの勝ち！", MsgBoxStyle.Information, MsgBoxTitle)
                 Else
                     MsgBox("黒の勝ち！", MsgBoxStyle.Information, MsgBoxTitle)
                 End If
-            ElseIf n > m Then
+            ElseIf siroCnt > kuroCnt Then
                 If FightStyle = FS_COMPUTER Then
                     MsgBox("きゃーきゃーきゃー！" & vbCrLf & _
                     "あたし、勝っちゃった！" & vbCrLf & _
@@ -421,7 +421,7 @@ Partial Public Class frmMain
 
             ' Reached only while empty cells remain. A side with no pieces left ends the game
             ' before the board is full.
-            If n = 0 Then
+            If siroCnt = 0 Then
                 '相手のコマが全部取られた場合負け
                 GameEndFlag = -1
                 buttonJunChange.Enabled = False
@@ -441,7 +441,7 @@ Partial Public Class frmMain
                     menuGameOver.Enabled = False
                 End If
 
-            ElseIf m = 0 Then
+            ElseIf kuroCnt = 0 Then
                 '相手のコマが全部取れた場合、勝ち
                 GameEndFlag = -1
                 buttonJunChange.Enabled = False
