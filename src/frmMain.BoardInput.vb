@@ -141,9 +141,8 @@ Partial Public Class frmMain
                 CursorObj.BackColor = Color.White
 
                 Dim X As Object = Chr(Asc(現在のX) + 16)
-                Dim Y As Object = 変更後のY
 
-                CursorLoc.Text = "カーソル（" + X + ", " + Y + "）"
+                CursorLoc.Text = "カーソル（" + X + ", " + 変更後のY + "）"
                 CursorObj = KomaObj(現在のX, Str(変更後のY))
             End If
 
@@ -157,9 +156,8 @@ Partial Public Class frmMain
                 CursorObj.BackColor = Color.White
 
                 Dim X As Object = Chr(Asc(変更後のX) + 16)
-                Dim Y As Object = 現在のY
 
-                CursorLoc.Text = "カーソル（" + X + ", " + Y + "）"
+                CursorLoc.Text = "カーソル（" + X + ", " + 現在のY + "）"
                 CursorObj = KomaObj(Str(変更後のX), 現在のY)
             End If
 
@@ -173,9 +171,8 @@ Partial Public Class frmMain
                 CursorObj.BackColor = Color.White
 
                 Dim X As Object = Chr(Asc(変更後のX) + 16)
-                Dim Y As Object = 現在のY
 
-                CursorLoc.Text = "カーソル（" + X + ", " + Y + "）"
+                CursorLoc.Text = "カーソル（" + X + ", " + 現在のY + "）"
                 CursorObj = KomaObj(Str(変更後のX), 現在のY)
             End If
 

@@ -125,7 +125,6 @@ Partial Public Class frmMain
         My.Forms.DialogHist.Show()
 
         Dim FightLog As String = ""
-        Dim Ex1() As String
         i = 1
         Do
             ' The history starts at index 1 and ends at the first entry whose column and row are
@@ -140,11 +139,9 @@ Partial Public Class frmMain
             Else
                 FightLog &= "●"
             End If
-            ReDim Ex1(5)
             ' Chr(64 + Col) turns column 1 into "A" and 8 into "H". Str adds a leading space for
             ' positive numbers, so row 3 shows as " 3".
-            Ex1(0) = FightLog : Ex1(1) = "（" : Ex1(2) = Chr(64 + Me.HistoryData(i).Col) : Ex1(3) = "," : Ex1(4) = Str(Me.HistoryData(i).Row) : Ex1(5) = "）" + System.Environment.NewLine()
-            FightLog = String.Concat(Ex1)
+            FightLog &= "（" & Chr(64 + Me.HistoryData(i).Col) & "," & Str(Me.HistoryData(i).Row) & "）" & System.Environment.NewLine()
             i += 1
         Loop Until i > 60
         My.Forms.DialogHist.txtHist.Text = FightLog
